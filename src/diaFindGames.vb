@@ -52,7 +52,7 @@ Public Class diaFindGames
 
         ' G-League starts checked, so this guard only matters if no league button is checked.
         If Not String.IsNullOrEmpty(sLeagueID) Then
-            Dim sURL As String = "https://api.ngss.nba.com:10000/Leagues/[LEAGUE]/games?FromDate=[YESTERDAY]&ToDate=[TOMORROW]&Limit=100"
+            Dim sURL As String = frmMain.API_URL_SCHEDULE & "/Leagues/[LEAGUE]/games?FromDate=[YESTERDAY]&ToDate=[TOMORROW]&Limit=100"
             sURL = sURL.Replace("[LEAGUE]", sLeagueID)
             sURL = sURL.Replace("[YESTERDAY]", dateFromTime.ToString("yyyy-MM-dd"))
             ' [TOMORROW] actually gets today plus two days, so the query covers four calendar
