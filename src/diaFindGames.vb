@@ -97,19 +97,23 @@ Public Class diaFindGames
                 Dim objResponse As HttpWebResponse = CType(objRequest.GetResponse(), HttpWebResponse)
                 Dim objStream As Stream
                 Dim s As String = ""
-                ' A non-200 response leaves s empty, and the function then returns False.
-                If objResponse.StatusCode = HttpStatusCode.OK Then
-                    objStream = objResponse.GetResponseStream()
-                    Dim objReader As New StreamReader(objStream)
-                    s = objReader.ReadToEnd()
-                    objReader.Close()
-                    objReader.Dispose()
-                    objStream.Close()
-                Else
-                    s = ""
-                End If
+                Try
+                    ' A non-200 response leaves s empty, and the function then returns False.
+                    If objResponse.StatusCode = HttpStatusCode.OK Then
+                        objStream = objResponse.GetResponseStream()
+                        Dim objReader As New StreamReader(objStream)
+                        s = objReader.ReadToEnd()
+                        objReader.Close()
+                        objReader.Dispose()
+                        objStream.Close()
+                    Else
+                        s = ""
+                    End If
+                Finally
+                    ' Closing the response closes its stream too, so nothing stays open when reading fails.
+                    objResponse.Close()
+                End Try
                 objStream = Nothing
-                objResponse.Close()
                 objResponse = Nothing
                 objRequest = Nothing
 
