@@ -147,10 +147,11 @@ Public Class diaFindGames
             Catch ex As Exception
                 bError = True
             End Try
-            ' If deserializing fails, myGames keeps the previous results and the list is rebuilt
-            ' from them.
-            If Not bError Then
-                myGames.Clear()
+            ' A response that can't be read as a schedule empties the list, and the user is told.
+            myGames.Clear()
+            If bError OrElse oSched?.data Is Nothing Then
+                MsgBox("The schedule response could not be read.", , "Schedule Error")
+            Else
                 For Each Game As clsSchedule_NGSS.Datum In oSched.data
                     If Game IsNot Nothing Then
                         myGames.Add(Game)

@@ -14,15 +14,10 @@ Public Class ScheduleApiFixture
     Implements IDisposable
 
     Public Const API_KEY As String = "test-key"
-    Private ReadOnly oStub As Process
+    Private oStub As Process
     Private ReadOnly sGamesFile As String = Path.GetTempFileName()
 
     Public Sub New()
-        Dim oListener As New TcpListener(IPAddress.Loopback, 0)
-        oListener.Start()
-        Dim iPort As Integer = CType(oListener.LocalEndpoint, IPEndPoint).Port
-        oListener.Stop()
-
         File.WriteAllText(sGamesFile, "{""00"": [" &
             GameJson("0022600003", 3, "Bulls", "Heat") & "," & GameJson("0022600002", 0, "Lakers", "Warriors") & "," &
             GameJson("0022600001", -1, "Celtics", "Knicks") & "," & GameJson("0022600004", -2, "Suns", "Jazz") & "," &
@@ -30,7 +25,18 @@ Public Class ScheduleApiFixture
             """10"": [" & GameJson("1022600001", 0, "Liberty", "Aces") & "], " &
             """20"": [" & GameJson("2022600001", 1, "Legends", "Vipers") & "]}")
 
-        oStub = Process.Start(New ProcessStartInfo("python3", "ngss_api.py --port " & iPort & " --key " & API_KEY & " """ & sGamesFile & """") With {
+        frmMain.API_URL_SCHEDULE = StartServer("ngss_api.py --port {0} --key " & API_KEY & " """ & sGamesFile & """", oStub)
+        frmMain.API_KEY_SCHEDULE = API_KEY
+    End Sub
+
+    ' Starts python3 with sArgs, a free loopback port in place of {0}, and returns its address once it answers.
+    Public Shared Function StartServer(sArgs As String, ByRef oServer As Process) As String
+        Dim oListener As New TcpListener(IPAddress.Loopback, 0)
+        oListener.Start()
+        Dim iPort As Integer = CType(oListener.LocalEndpoint, IPEndPoint).Port
+        oListener.Stop()
+
+        oServer = Process.Start(New ProcessStartInfo("python3", String.Format(sArgs, iPort)) With {
             .UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
         For i As Integer = 1 To 100
             Try
@@ -41,9 +47,8 @@ Public Class ScheduleApiFixture
                 Threading.Thread.Sleep(100)
             End Try
         Next
-        frmMain.API_KEY_SCHEDULE = API_KEY
-        frmMain.API_URL_SCHEDULE = "http://127.0.0.1:" & iPort
-    End Sub
+        Return "http://127.0.0.1:" & iPort
+    End Function
 
     ' A game of the stand-in's file, at 13:00 local time iDays from today.
     Private Shared Function GameJson(sId As String, iDays As Integer, sHome As String, sAway As String) As String
@@ -144,6 +149,36 @@ Public Class FindGamesTests
             End Using
         Finally
             frmMain.API_KEY_SCHEDULE = ScheduleApiFixture.API_KEY
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnreadableSchedule_EmptiesTheListAndShowsScheduleError()
+        ' Files served as each league's reply: WNBA's game has a null time, which can't be read, and
+        ' G-League's reply has no data.
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Path.Combine(sDir, "Leagues", "10"))
+        Directory.CreateDirectory(Path.Combine(sDir, "Leagues", "20"))
+        File.WriteAllText(Path.Combine(sDir, "Leagues", "10", "games"), "{""data"": [{""gameId"": ""1022600001"", ""gameTimeLocal"": null}]}")
+        File.WriteAllText(Path.Combine(sDir, "Leagues", "20", "games"), "{}")
+        Dim sStubUrl As String = frmMain.API_URL_SCHEDULE
+        Dim oServer As Process = Nothing
+        Try
+            Using dia As New diaFindGames
+                dia.Show()
+                Assert.NotEmpty(FindGames(dia, dia.rbtnNBA))
+                frmMain.API_URL_SCHEDULE = ScheduleApiFixture.StartServer("-m http.server {0} --bind 127.0.0.1 --directory """ & sDir & """", oServer)
+                For Each rbtnLeague As RadioButton In {dia.rbtnWNBA, dia.rbtnGLEAGUE}
+                    Dim bErrorShown As Boolean = False
+                    WhenFormOpens("Schedule Error", Sub(box) bErrorShown = True)
+                    Assert.Empty(FindGames(dia, rbtnLeague))
+                    Assert.True(bErrorShown)
+                Next
+            End Using
+        Finally
+            frmMain.API_URL_SCHEDULE = sStubUrl
+            oServer?.Kill()
+            Directory.Delete(sDir, True)
         End Try
     End Sub
 End Class
