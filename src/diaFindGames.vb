@@ -84,9 +84,8 @@ Public Class diaFindGames
 
     Private Function getJSONFromURL(API_URL As String, API_KEY As String, ByRef sJSON As String) As Boolean
         Try
-            ' 3072 is the numeric value of SecurityProtocolType.Tls12, which .NET 4.0 has no enum
-            ' member for. This sets the protocol for the whole process, not just this request.
-            ServicePointManager.SecurityProtocol = CType(3072, SecurityProtocolType)
+            ' This sets the protocol for the whole process, not just this request.
+            ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
 
             Dim objRequest As HttpWebRequest = CType(WebRequest.Create(API_URL), HttpWebRequest)
             objRequest.Method = "GET"
