@@ -38,8 +38,7 @@ Public Class diaFindGames
 
     Private Sub btnFindGames_Click(sender As Object, e As EventArgs) Handles btnFindGames.Click
         Dim dateFromTime As DateTime = Now.Subtract(New TimeSpan(1, 0, 0, 0))
-        Dim dateToTime As DateTime = Now.ToString("yyyy-MM-dd")
-        Dim dateToTimeTest As DateTime = Now.Add(New TimeSpan(2, 0, 0, 0))
+        Dim dateToTime As DateTime = Now.Add(New TimeSpan(2, 0, 0, 0))
 
         Dim sLeagueID As String = ""
         If rbtnNBA.Checked Then
@@ -57,7 +56,7 @@ Public Class diaFindGames
             sURL = sURL.Replace("[YESTERDAY]", dateFromTime.ToString("yyyy-MM-dd"))
             ' [TOMORROW] actually gets today plus two days, so the query covers four calendar
             ' days: yesterday, today, and the next two. Limit=100 caps how many games come back.
-            sURL = sURL.Replace("[TOMORROW]", dateToTimeTest.ToString("yyyy-MM-dd"))
+            sURL = sURL.Replace("[TOMORROW]", dateToTime.ToString("yyyy-MM-dd"))
 
             Dim sJSON As String = ""
             If getJSONFromURL(sURL, frmMain.API_KEY_SCHEDULE, sJSON) Then
