@@ -72,9 +72,7 @@ Public Class diaFindGames
         lstGames.Items.Clear()
         For Each Game As clsSchedule_NGSS.Datum In myGames
             If Game IsNot Nothing Then
-                If Game IsNot Nothing Then
-                    lstGames.Items.Add("[" & Game.gameId & "] (" & Game.gameTimeLocal.ToString & ") " & Game.homeTeam.teamName & " VS " & Game.awayTeam.teamName)
-                End If
+                lstGames.Items.Add("[" & Game.gameId & "] (" & Game.gameTimeLocal.ToString & ") " & Game.homeTeam.teamName & " VS " & Game.awayTeam.teamName)
             Else
                 lstGames.Items.Add("NULL")
             End If
