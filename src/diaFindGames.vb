@@ -18,8 +18,7 @@ Public Class diaFindGames
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim iGame As Integer = -1
-        iGame = lstGames.SelectedIndex
+        Dim iGame As Integer = lstGames.SelectedIndex
         If iGame > -1 Then
             ' The index lines up with myGames only because PopulateGameListbox adds exactly one
             ' item per entry, in the same order.
