@@ -1,13 +1,13 @@
 Public Class clsBoxscore
-    ''' <summary>
-    ''' Both team classes hold the same members but are distinct types, so a change to one must be
-    ''' made in the other, and code written for one cannot take the other.
-    ''' </summary>
     Public Class Arena
         Public Property arenaId As Integer
         Public Property arenaName As String
     End Class
 
+    ''' <summary>
+    ''' Both team classes hold the same members but are distinct types, so a change to one must be
+    ''' made in the other, and code written for one cannot take the other.
+    ''' </summary>
     Public Class AwayTeam
         ''' <summary>
         ''' Declared as Object, so this holds whatever the JSON value is, and callers must convert
